@@ -32,7 +32,7 @@ static const char *failed_in[ERR_COUNT];
 struct counter {
     double rate, start;
     long long load;
-    int range, running;
+    int range, pending_range, running, marked, load_pending, pending_load, latched;
 };
 
 struct card {
@@ -93,6 +93,19 @@ static long long count_at(const struct counter *k, double t)
     if (k->range > 0)
         v = (v % k->range + k->range) % k->range;
     return v;
+}
+
+/* Counter k, or NULL when k is not 0 to 2. */
+static struct counter *counter_of(struct card *c, int k)
+{
+    return k >= 0 && k < COUNTERS ? &c->cnt[k] : NULL;
+}
+
+/* Counting goes on from value, as of time t. */
+static void load(struct counter *k, long long value, double t)
+{
+    k->load = value;
+    k->start = t;
 }
 
 static int source_value(struct card *c, int source, double t)
@@ -201,8 +214,7 @@ int Td_Start_Acquisition(int handle, int mode)
     c->records_read = 0;
     for (int k = 0; k < COUNTERS; k++)
         if (c->scan_counter[k]) {
-            c->cnt[k].load = 0;
-            c->cnt[k].start = c->started;
+            load(&c->cnt[k], 0, c->started);
             c->cnt[k].running = 1;
         }
     return 0;
@@ -244,5 +256,92 @@ int Td_Stop_Acquisition(int handle)
 {
     CARD(__func__);
     c->mode = 0;
+    return 0;
+}
+
+int Td_Set_Counter_Parameters(int handle, int counter, int name, int value)
+{
+    CARD(__func__);
+    struct counter *k = counter_of(c, counter);
+    if (!k)
+        return fail(ERR_PARAMETER, __func__);
+    if (name == SET_CNT_range)
+        k->pending_range = value;
+    return 0;
+}
+
+int Td_Save_Counter_Parameters(int handle)
+{
+    CARD(__func__);
+    for (int i = 0; i < COUNTERS; i++)
+        c->cnt[i].range = c->cnt[i].pending_range;
+    return 0;
+}
+
+int Td_Start_Counter(int handle, int counter)
+{
+    CARD(__func__);
+    struct counter *k = counter_of(c, counter);
+    if (!k)
+        return fail(ERR_PARAMETER, __func__);
+    k->marked = 1;
+    return 0;
+}
+
+int Td_Save_StartStop_Counter(int handle)
+{
+    CARD(__func__);
+    double t = now();
+    for (int i = 0; i < COUNTERS; i++) {
+        struct counter *k = &c->cnt[i];
+        if (k->marked && !k->running) {
+            load(k, k->load, t);
+            k->running = 1;
+        }
+    }
+    return 0;
+}
+
+int Td_Set_Counter(int handle, int counter, int *values, int n)
+{
+    CARD(__func__);
+    if (!counter_of(c, counter) || n < 1 || !counter_of(c, counter + n - 1))
+        return fail(ERR_PARAMETER, __func__);
+    for (int i = 0; i < n; i++) {
+        c->cnt[counter + i].pending_load = values[i];
+        c->cnt[counter + i].load_pending = 1;
+    }
+    return 0;
+}
+
+int Td_Save_Counter(int handle)
+{
+    CARD(__func__);
+    double t = now();
+    for (int i = 0; i < COUNTERS; i++) {
+        struct counter *k = &c->cnt[i];
+        if (k->load_pending)
+            load(k, k->pending_load, t);
+        k->load_pending = 0;
+    }
+    return 0;
+}
+
+int Td_Load_Counter(int handle, int source)
+{
+    CARD(__func__);
+    double t = now();
+    for (int i = 0; i < COUNTERS; i++)
+        c->cnt[i].latched = (int)count_at(&c->cnt[i], t);
+    return 0;
+}
+
+int Td_Get_Counter(int handle, int counter, int *buffer, int n, int source)
+{
+    CARD(__func__);
+    if (!counter_of(c, counter) || n < 1 || !counter_of(c, counter + n - 1))
+        return fail(ERR_PARAMETER, __func__);
+    for (int i = 0; i < n; i++)
+        buffer[i] = c->cnt[counter + i].latched;
     return 0;
 }

@@ -1,3 +1,6 @@
+' Windows Forms under Mono runs on one thread at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 Public Class AnalogTests
 	<Fact>
 	Public Sub StartShowsTheLevelsUntilStop()

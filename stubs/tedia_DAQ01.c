@@ -116,7 +116,7 @@ static int source_value(struct card *c, int source, double t)
 }
 
 /* A buffer passed in non-empty (VB's pre-filled strings) has exactly that room: the text is cut
-   to it and the rest stays filled with spaces. An empty one has EMPTY_BUFFER_ROOM characters. */
+   to it and the rest is filled with spaces. An empty one has EMPTY_BUFFER_ROOM characters. */
 static void write_text(char *buffer, const char *text)
 {
     size_t room = strlen(buffer), length = strlen(text);

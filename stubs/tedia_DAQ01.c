@@ -175,8 +175,7 @@ int Td_Get_ErrorMessage(int code, char *function, char *message)
 int Td_Config_Acquisition(int handle, int source, int range, int position, int count)
 {
     CARD(__func__);
-    int counter = source - SOURCE_COUNTER;
-    if (!(source >= 0 && source < INPUTS) && !(counter >= 0 && counter < COUNTERS))
+    if (!(source >= 0 && source < INPUTS) && !counter_of(c, source - SOURCE_COUNTER))
         return fail(ERR_PARAMETER, __func__);
     if (position < 0 || position >= count || count > SCAN_MAX)
         return fail(ERR_PARAMETER, __func__);
@@ -188,7 +187,7 @@ int Td_Config_Acquisition(int handle, int source, int range, int position, int c
 int Td_Config_ScanCounter(int handle, int mode, int counter)
 {
     CARD(__func__);
-    if (counter < 0 || counter >= COUNTERS)
+    if (!counter_of(c, counter))
         return fail(ERR_PARAMETER, __func__);
     c->scan_counter[counter] = mode;
     return 0;

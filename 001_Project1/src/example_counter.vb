@@ -49,7 +49,9 @@ Friend Class example_counter
         Dim buffer As Integer
 
         ' If the load fails, no box is updated this tick; a failed read leaves only its own box at
-        ' the last value.
+        ' the last value. Polling pauses while a tick runs, so a failing card shows one error box at
+        ' a time.
+        ExecuteTimer.Enabled = False
         If ResolveError(Td_Load_Counter(Ihandle, 0)) Then
             If ResolveError(Td_Get_Counter(Ihandle, 0, buffer, 1, 0)) Then
                 Text1.Text = CStr(buffer)
@@ -61,6 +63,7 @@ Friend Class example_counter
                 Text3.Text = CStr(buffer)
             End If
         End If
+        ExecuteTimer.Enabled = True
     End Sub
 
     Private Sub example_counter_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load

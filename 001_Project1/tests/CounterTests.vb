@@ -43,4 +43,29 @@ Public Class CounterTests
 		' The box's title is the driver's message for the code, in ResolveError's pre-filled buffer.
 		Assert.Equal("handle not open", shown.TrimEnd())
 	End Sub
+	<Fact>
+	Public Sub CardThatStopsAnsweringPausesPollingUntilTheBoxCloses()
+		Environment.SetEnvironmentVariable("TEDIA_DAQ01_CARDS", "EXAM_COUNTER")
+		Environment.SetEnvironmentVariable("TEDIA_DAQ01_CNT", "100")
+		Dim pausedWhileShown As Boolean
+		Dim closer As New Timer With {.Interval = 500}
+		Using form As New Project1.example_counter
+			form.Show()
+			RunEvents(300)
+			AddHandler closer.Tick, Sub()
+				closer.Stop()
+				pausedWhileShown = Not form.ExecuteTimer.Enabled
+				' The card answers again, reopened with its counters stopped at 0, and the box closes.
+				Project1.Td_Init_Driver(0, "EXAM_COUNTER")
+				Application.OpenForms.Cast(Of Form)().Single(Function(box) box IsNot form).Close()
+			End Sub
+			closer.Start()
+			' The card's only handle is 1; closing it makes every call fail.
+			Project1.Td_Close_Driver(1)
+			RunEvents(1000)
+			Assert.True(pausedWhileShown)
+			Assert.Equal("0", form.Text1.Text)
+			form.Close()
+		End Using
+	End Sub
 End Class

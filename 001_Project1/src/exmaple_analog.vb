@@ -75,7 +75,7 @@ Friend Class exmaple_analog
 
             ' Each record holds five values, channels 0 to 3 then the counter, so record k starts
             ' at k*5; 15 values read give 3 records and only the last stays on screen.
-            dwCountsValue = Trows / 5
+            dwCountsValue = Trows \ 5
             If dwCountsValue > 0 Then
                 For index_ch = 0 To dwCountsValue - 1
                     Text1.Text = Str(dwValue(index_ch * 5 + 0))
@@ -101,8 +101,6 @@ Friend Class exmaple_analog
 
     Private Sub Command2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command2.Click
         Dim Ierror As Integer
-        Command1.Enabled = True
-        Command2.Enabled = False
         'Zastavit snimani
         Ierror = Td_Stop_Acquisition(Ihandle)
         If Ierror <> 0 Then
@@ -110,7 +108,10 @@ Friend Class exmaple_analog
             Exit Sub
         End If
 
-        ' Reached only when stopping succeeds; otherwise the read loop keeps going.
+        ' Reached only when stopping succeeds; otherwise the read loop keeps going and Start stays
+        ' disabled.
+        Command1.Enabled = True
+        Command2.Enabled = False
         Fis_running = False
     End Sub
 

@@ -50,7 +50,7 @@ Module tedia_daq01h
 	Public Declare Function Td_Config_ScanCounter Lib "tedia_DAQ01" (ByVal handle As Integer, ByVal parametr0 As Integer, ByVal index_ As Integer) As Integer
 	Public Declare Function Td_Config_Timing_Acquisition Lib "tedia_DAQ01" (ByVal handle As Integer, ByRef frequency As Double, ByRef period As Double) As Integer
 	Public Declare Function Td_Config_Timing_Generating Lib "tedia_DAQ01" (ByVal handle As Integer, ByRef frequency As Double, ByRef period As Double) As Integer
-	Public Declare Function Td_Driver_Version Lib "tedia_DAQ01" (ByRef version_hi As Long, ByRef version_low As Long, ByVal select1 As Long) As Long
+	Public Declare Function Td_Driver_Version Lib "tedia_DAQ01" (ByRef version_hi As Integer, ByRef version_low As Integer, ByVal select1 As Integer) As Integer
 	''' <summary>
 	''' buffer takes the first element of an Integer array passed ByRef, and the driver works on the
 	''' elements that follow it. The array must be large enough for size_buffer. recorded_row is

@@ -43,6 +43,7 @@ Public Class CounterTests
 		' The box's title is the driver's message for the code, in ResolveError's pre-filled buffer.
 		Assert.Equal("handle not open", shown.TrimEnd())
 	End Sub
+
 	<Fact>
 	Public Sub CardThatStopsAnsweringPausesPollingUntilTheBoxCloses()
 		Environment.SetEnvironmentVariable("TEDIA_DAQ01_CARDS", "EXAM_COUNTER")

@@ -13,12 +13,12 @@ Friend Class exmaple_analog
         Dim index_ch As Integer
         Dim dCycleTime As Double
         Dim Ierror As Integer
-        Const ClockSource As Integer = 5
+        Const NumberOfChannels As Integer = 5
         Dim Time As Double
 
         For index_ch = 0 To 3
             'inicializace analogictych vstupnich kanalu
-            Ierror = Td_Config_Acquisition(Ihandle, index_ch, 0, index_ch, ClockSource) '1000 vzorku v bufferu
+            Ierror = Td_Config_Acquisition(Ihandle, index_ch, 0, index_ch, NumberOfChannels) '1000 vzorku v bufferu
             If Ierror <> 0 Then
                 Ierror = MsgBox("Nezdarena inicializace karty!", 0, "")
                 Exit Sub
@@ -27,7 +27,7 @@ Friend Class exmaple_analog
 
         ' Position 4 follows positions 0 to 3 set in the loop above, giving the fifth value in
         ' each record read below.
-        Ierror = Td_Config_Acquisition(Ihandle, 256, 0, 4, ClockSource)
+        Ierror = Td_Config_Acquisition(Ihandle, 256, 0, 4, NumberOfChannels)
         If Ierror <> 0 Then
             Ierror = MsgBox("Nezdarena inicializace karty!", 0, "")
             Exit Sub
@@ -75,14 +75,14 @@ Friend Class exmaple_analog
 
             ' Each record holds five values, channels 0 to 3 then the counter, so record k starts
             ' at k*5; 15 values read give 3 records and only the last stays on screen.
-            dwCountsValue = Trows \ 5
+            dwCountsValue = Trows \ NumberOfChannels
             If dwCountsValue > 0 Then
                 For index_ch = 0 To dwCountsValue - 1
-                    Text1.Text = Str(dwValue(index_ch * 5 + 0))
-                    Text2.Text = Str(dwValue(index_ch * 5 + 1))
-                    Text3.Text = Str(dwValue(index_ch * 5 + 2))
-                    Text4.Text = Str(dwValue(index_ch * 5 + 3))
-                    Text5.Text = Str(dwValue(index_ch * 5 + 4))
+                    Text1.Text = Str(dwValue(index_ch * NumberOfChannels + 0))
+                    Text2.Text = Str(dwValue(index_ch * NumberOfChannels + 1))
+                    Text3.Text = Str(dwValue(index_ch * NumberOfChannels + 2))
+                    Text4.Text = Str(dwValue(index_ch * NumberOfChannels + 3))
+                    Text5.Text = Str(dwValue(index_ch * NumberOfChannels + 4))
                     Text1.Refresh()
                     Text2.Refresh()
                     Text3.Refresh()

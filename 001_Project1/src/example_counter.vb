@@ -88,8 +88,8 @@ Friend Class example_counter
         'Nastavení a odstartování tří obousměrných čítačů
         counter = 0
         Do While counter <= 2
-            If Not ResolveError(Td_Set_Counter_Parameters(Ihandle, counter, 11, 5)) Then GoTo Proc_end
-            If Not ResolveError(Td_Set_Counter_Parameters(Ihandle, counter, 10, 10000)) Then GoTo Proc_end
+            If Not ResolveError(Td_Set_Counter_Parameters(Ihandle, counter, SET_CNT_CWReg, 5)) Then GoTo Proc_end
+            If Not ResolveError(Td_Set_Counter_Parameters(Ihandle, counter, SET_CNT_range, 10000)) Then GoTo Proc_end
             If Not ResolveError(Td_Save_Counter_Parameters(Ihandle)) Then GoTo Proc_end
             If Not ResolveError(Td_Start_Counter(Ihandle, counter)) Then GoTo Proc_end
             If Not ResolveError(Td_Save_StartStop_Counter(Ihandle)) Then GoTo Proc_end

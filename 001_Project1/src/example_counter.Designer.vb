@@ -31,7 +31,6 @@
 	'It can be modified using the Windows Form Designer.
 	'Do not modify it using the code editor.
 	<System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
-Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(example_counter))
 		Me.components = New System.ComponentModel.Container()
 		Me.ToolTip1 = New System.Windows.Forms.ToolTip(components)
 		Me.ExecuteTimer = New System.Windows.Forms.Timer(components)

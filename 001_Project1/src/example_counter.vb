@@ -67,13 +67,10 @@ Friend Class example_counter
     End Sub
 
     Private Sub example_counter_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        Dim Serror As String  'chybová hlášení z Td_
         Dim res As Integer    'výsledky Td_
         'Bude používat pouze první tři čítače
         'tak jako v předchozím příkladu
         Dim counter As Integer  'proměnná používaná jako index čítače
-
-        Serror = "                            "
 
         'Inicializace a zjištění jména karty s přiřazeným jménem EXAM_COUNTER
         res = Td_Init_Driver(Ihandle, "EXAM_COUNTER")
@@ -106,8 +103,6 @@ Proc_end:
     End Sub
 
     Private Sub example_counter_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Dim Cancel As Boolean = eventArgs.Cancel
-        Dim UnloadMode As System.Windows.Forms.CloseReason = eventArgs.CloseReason
         Dim Ib As Integer 'pomocný Integer pro komunikaci s driverem
 
         ' Stop polling first so no tick uses the handle after it is closed.
@@ -123,7 +118,6 @@ Proc_end:
             ' closes.
             Fis_open = False
         End If
-        eventArgs.Cancel = Cancel
     End Sub
 
     Private Sub ZeroCNT0_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ZeroCNT0.Click

@@ -137,10 +137,7 @@ Friend Class exmaple_analog
 
     End Sub
     Private Sub exmaple_analog_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        ' Written back unchanged, so closing is never cancelled.
-        Dim Cancel As Boolean = eventArgs.Cancel
         Dim Ierror As Integer
-        Dim UnloadMode As System.Windows.Forms.CloseReason = eventArgs.CloseReason
 
         ' Clearing both flags ends a read loop still running inside DoEvents at its next check.
         If Fis_open = True Then
@@ -153,7 +150,5 @@ Friend Class exmaple_analog
             Fis_open = False
 
         End If
-
-        eventArgs.Cancel = Cancel
     End Sub
 End Class

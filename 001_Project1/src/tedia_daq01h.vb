@@ -41,7 +41,7 @@ Module tedia_daq01h
 	Public Declare Function Td_Config_Acquisition Lib "tedia_DAQ01" (ByVal handle As Integer, ByVal parametr0 As Integer, ByVal parametr1 As Integer, ByVal index_of_channel As Integer, ByVal number_of_channels As Integer) As Integer
 	Public Declare Function Td_Config_DIO Lib "tedia_DAQ01" (ByVal handle As Integer, ByVal parametr0 As Integer, ByVal parametr1 As Integer, ByVal index_of_dio As Integer) As Integer
 	Public Declare Function Td_Config_Generating Lib "tedia_DAQ01" (ByVal handle As Integer, ByVal parametr0 As Integer, ByVal parametr1 As Integer, ByVal index_of_channel As Integer, ByVal number_of_channels As Integer) As Integer
-	Public Declare Function Td_Config_Generating_Mode Lib "tedia_DAQ01" (ByVal handle As Integer, ByVal p_mode As Integer, ByVal d_mode As Integer, ByVal wait_for_acquisitionAs As Integer) As Integer
+	Public Declare Function Td_Config_Generating_Mode Lib "tedia_DAQ01" (ByVal handle As Integer, ByVal p_mode As Integer, ByVal d_mode As Integer, ByVal wait_for_acquisition As Integer) As Integer
 	''' <summary>
 	''' frequency and period are ByRef, so the variables may hold different values after the call.
 	''' Read them back rather than reuse the requested values.
